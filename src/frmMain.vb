@@ -10,6 +10,17 @@ Public Class frmMain
         For i = 0 To ColumnFields.Length - 1
             lvwMain.Columns(i).Width = GetType(Settings).GetField(ColumnFields(i)).GetValue(MainSettings)
         Next
+        txtUserName.AutoCompleteCustomSource.AddRange(New XmlSerializer(GetType(String())).Deserialize(New StringReader(My.Resources.usersuggest)))
+
+        ' Without the file the list starts empty.
+        If File.Exists(SettingsPath & "users.xml") Then
+            Using fs As New FileStream(SettingsPath & "users.xml", FileMode.Open)
+                For Each User As String() In New XmlSerializer(GetType(List(Of String()))).Deserialize(fs)
+                    AddUser(User(0))
+                    SetUserEdit(User(0), User(1), User(2), User(3), User(4))
+                Next
+            End Using
+        End If
 
     End Sub
 
@@ -27,9 +38,84 @@ Public Class frmMain
         Next
         SaveSetting(SettingsPath & "settings.xml")
 
+        ' Each user is kept as {name, note, URL1, URL2, URL3}.
+        Dim Users As New List(Of String())
+        For Each Item As ListViewItem In lvwMain.Items
+            Users.Add({Item.SubItems(chdName.Index).Text, Item.SubItems(chdNote.Index).Text, Item.SubItems(chdUrl1.Index).Text, Item.SubItems(chdUrl2.Index).Text, Item.SubItems(chdUrl3.Index).Text})
+        Next
+        Using fs As New FileStream(SettingsPath & "users.xml", FileMode.Create)
+            Dim serializer As New XmlSerializer(GetType(List(Of String())))
+            serializer.Serialize(fs, Users)
+        End Using
+
     End Sub
 
     Public Sub SetUserEdit(ByVal Name As String, ByVal Note As String, ByVal Url1 As String, ByVal Url2 As String, ByVal Url3 As String)
+
+        Dim Item As ListViewItem = FindUser(Name)
+        Item.SubItems(chdNote.Index).Text = Note
+        Item.SubItems(chdUrl1.Index).Text = Url1
+        Item.SubItems(chdUrl2.Index).Text = Url2
+        Item.SubItems(chdUrl3.Index).Text = Url3
+
+    End Sub
+
+    Private Function FindUser(ByVal Name As String) As ListViewItem
+
+        For Each Item As ListViewItem In lvwMain.Items
+            If Item.SubItems(chdName.Index).Text = Name Then Return Item
+        Next
+        Return Nothing
+
+    End Function
+
+    ''' <summary>
+    ''' An empty name, or a name already listed, adds nothing: SetUserEdit finds a row by its name.
+    ''' </summary>
+    Private Sub AddUser(ByVal Name As String)
+
+        If Name = "" OrElse FindUser(Name) IsNot Nothing Then Return
+        Dim Cells(ColumnFields.Length - 1) As String
+        Cells(chdName.Index) = Name
+        lvwMain.Items.Add(New ListViewItem(Cells))
+
+    End Sub
+
+    Private Sub cmdAdd_Click(sender As Object, e As EventArgs) Handles cmdAdd.Click
+
+        AddUser(txtUserName.Text.Trim)
+        txtUserName.Clear()
+
+    End Sub
+
+    ''' <summary>
+    ''' The menu opens only on a selected row, which each item acts on.
+    ''' </summary>
+    Private Sub cmsMain_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles cmsMain.Opening
+
+        e.Cancel = lvwMain.SelectedItems.Count = 0
+
+    End Sub
+
+    Private Sub mnuEdit_Click(sender As Object, e As EventArgs) Handles mnuEdit.Click
+
+        Dim dlg As New frmUserEdit
+        dlg.ShowDialog(Me)
+        ' Under Mono, frmUserEdit's Dispose on OK ends the dialog but leaves this window disabled.
+        Enabled = True
+
+    End Sub
+
+    Private Sub mnuRemove_Click(sender As Object, e As EventArgs) Handles mnuRemove.Click
+
+        lvwMain.SelectedItems(0).Remove()
+
+    End Sub
+
+    Private Sub mnuUrl_Click(sender As Object, e As EventArgs) Handles mnuUrl1.Click, mnuUrl2.Click, mnuUrl3.Click
+
+        Dim Url As String = lvwMain.SelectedItems(0).SubItems(chdUrl1.Index + Array.IndexOf({mnuUrl1, mnuUrl2, mnuUrl3}, sender)).Text
+        If Url <> "" Then Process.Start(Url)
 
     End Sub
 

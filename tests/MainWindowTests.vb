@@ -25,6 +25,20 @@ Public Class MainWindowTests
         f.Show()
     End Sub
 
+    Private Sub AddUsers(ParamArray Names() As String)
+        For Each Name In Names
+            f.txtUserName.Text = Name
+            f.cmdAdd.PerformClick()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Each row's name, note, URL1, URL2 and URL3, ordered by name.
+    ''' </summary>
+    Private Function UserCells() As String()()
+        Return f.lvwMain.Items.Cast(Of ListViewItem).Select(Function(Item) {f.chdName, f.chdNote, f.chdUrl1, f.chdUrl2, f.chdUrl3}.Select(Function(c) Item.SubItems(c.Index).Text).ToArray).OrderBy(Function(Cells) Cells(0)).ToArray
+    End Function
+
     <Fact>
     Sub ClosingSavesPlaceSizeAndWidthsForLoadSetting()
         Start()
@@ -34,6 +48,36 @@ Public Class MainWindowTests
         MainSettings = New Settings
         LoadSetting(SettingsPath & "settings.xml")
         Assert.Equal({30, 40, 700, 500, 155}, {MainSettings.MainLeft, MainSettings.MainTop, MainSettings.MainWidth, MainSettings.MainHeight, MainSettings.clanName})
+    End Sub
+
+    <Fact>
+    Sub AddSkipsEmptyAndRepeatedNames()
+        Start()
+        AddUsers("Bravo", "", " ", "Alpha", "Bravo")
+        Assert.Equal({"Alpha", "Bravo"}, UserCells().Select(Function(Cells) Cells(0)))
+    End Sub
+
+    <Fact>
+    Sub EditDialogOkWritesNoteAndUrlsIntoTheRow()
+        Start()
+        AddUsers("Alpha", "Bravo")
+        f.lvwMain.Items.Cast(Of ListViewItem).First(Function(Item) Item.SubItems(f.chdName.Index).Text = "Bravo").Selected = True
+        Dim dlg As New frmUserEdit
+        dlg.Show()
+        dlg.txtNote.Text = "note"
+        dlg.txtUrl2.Text = "http://u2"
+        dlg.cmdOK.PerformClick()
+        Assert.Equal({({"Alpha", "", "", "", ""}), ({"Bravo", "note", "", "http://u2", ""})}, UserCells())
+    End Sub
+
+    <Fact>
+    Sub UsersWithNotesAndUrlsComeBackAfterCloseAndStart()
+        Start()
+        AddUsers("Alpha", "Bravo")
+        f.SetUserEdit("Bravo", "n", "u1", "u2", "u3")
+        f.Close()
+        Start()
+        Assert.Equal({({"Alpha", "", "", "", ""}), ({"Bravo", "n", "u1", "u2", "u3"})}, UserCells())
     End Sub
 
 End Class
