@@ -11,6 +11,8 @@ Public Class frmMain
             lvwMain.Columns(i).Width = GetType(Settings).GetField(ColumnFields(i)).GetValue(MainSettings)
         Next
         txtUserName.AutoCompleteCustomSource.AddRange(New XmlSerializer(GetType(String())).Deserialize(New StringReader(My.Resources.usersuggest)))
+        cboGameType.SelectedIndex = MainSettings.GameType
+        chkLogView.Checked = MainSettings.LogView
 
         ' Without the file the list starts empty.
         If File.Exists(SettingsPath & "users.xml") Then
@@ -36,6 +38,9 @@ Public Class frmMain
         For i = 0 To ColumnFields.Length - 1
             GetType(Settings).GetField(ColumnFields(i)).SetValue(MainSettings, lvwMain.Columns(i).Width)
         Next
+        MainSettings.GameType = cboGameType.SelectedIndex
+        MainSettings.LogView = chkLogView.Checked
+        If chkLogView.Checked Then MainSettings.LogSplit = spcMain.SplitterDistance
         SaveSetting(SettingsPath & "settings.xml")
 
         ' Each user is kept as {name, note, URL1, URL2, URL3}.
@@ -116,6 +121,49 @@ Public Class frmMain
 
         Dim Url As String = lvwMain.SelectedItems(0).SubItems(chdUrl1.Index + Array.IndexOf({mnuUrl1, mnuUrl2, mnuUrl3}, sender)).Text
         If Url <> "" Then Process.Start(Url)
+
+    End Sub
+
+    Private Sub chkLogView_CheckedChanged(sender As Object, e As EventArgs) Handles chkLogView.CheckedChanged
+
+        ' While the log pane is hidden, MainSettings.LogSplit keeps the splitter's place: Mono
+        ' drops SplitterDistance while a panel is collapsed.
+        If chkLogView.Checked Then
+            spcMain.Panel2Collapsed = False
+            spcMain.SplitterDistance = MainSettings.LogSplit
+        Else
+            MainSettings.LogSplit = spcMain.SplitterDistance
+            spcMain.Panel2Collapsed = True
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Asks the server about each listed user. The answer has an element for each field of the
+    ''' columns presence to eloTeamMax, named as in Settings; without them the name is unknown.
+    ''' </summary>
+    Private Sub cmdCheck_Click(sender As Object, e As EventArgs) Handles cmdCheck.Click
+
+        Using Client As New Net.WebClient With {.Encoding = System.Text.Encoding.UTF8}
+            For Each Item As ListViewItem In lvwMain.Items
+                Dim Name As String = Item.SubItems(chdName.Index).Text
+                Dim Result As String = "OK"
+                Try
+                    Dim Answer As String = Client.DownloadString(My.Settings.ServerUrl & "?game=" & cboGameType.SelectedIndex & "&name=" & Uri.EscapeDataString(Name))
+                    If Answer.Contains("<name>") Then
+                        For i = 0 To chdEloTeamMax.Index
+                            Item.SubItems(i).Text = GetTrimString(Answer, "<" & ColumnFields(i) & ">", "</" & ColumnFields(i) & ">")
+                        Next
+                    Else
+                        Result = "ユーザーが見つかりません"
+                        Item.SubItems(chdPresence.Index).Text = Result
+                    End If
+                Catch ex As Net.WebException
+                    Result = "エラー: " & ex.Message
+                End Try
+                txtLog.AppendText(Now.ToString & " " & Name & " " & Result & vbCrLf)
+            Next
+        End Using
 
     End Sub
 

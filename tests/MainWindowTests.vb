@@ -80,4 +80,32 @@ Public Class MainWindowTests
         Assert.Equal({({"Alpha", "", "", "", ""}), ({"Bravo", "n", "u1", "u2", "u3"})}, UserCells())
     End Sub
 
+    <Fact>
+    Sub CheckFillsKnownUserAndLogsUnknownUserAndUnreachableServer()
+        Dim Listener As New Net.HttpListener
+        Listener.Prefixes.Add("http://127.0.0.1:18080/")
+        Listener.Start()
+        Task.Run(Sub()
+                     Do
+                         Dim Context As Net.HttpListenerContext = Listener.GetContext()
+                         Dim Query = Context.Request.QueryString
+                         Dim Body() As Byte = System.Text.Encoding.UTF8.GetBytes(If(Query("name") = "Alpha", "<presence>online</presence><name>Alpha</name><clanName>game" & Query("game") & "</clanName>", "<user></user>"))
+                         Context.Response.OutputStream.Write(Body, 0, Body.Length)
+                         Context.Response.Close()
+                     Loop
+                 End Sub)
+        Global.ESOUserChecker.My.MySettings.Default("ServerUrl") = "http://127.0.0.1:18080/user"
+        Start()
+        AddUsers("Alpha", "Zed")
+        f.cboGameType.SelectedIndex = 1
+        f.cmdCheck.PerformClick()
+        Dim Rows = f.lvwMain.Items.Cast(Of ListViewItem).OrderBy(Function(Item) Item.SubItems(f.chdName.Index).Text).ToArray
+        Assert.Equal({"online", "game1"}, {Rows(0).SubItems(f.chdPresence.Index).Text, Rows(0).SubItems(f.chdClanName.Index).Text})
+        Assert.Equal("ユーザーが見つかりません", Rows(1).SubItems(f.chdPresence.Index).Text)
+        Assert.Contains("Zed ユーザーが見つかりません", f.txtLog.Text)
+        Listener.Stop()
+        f.cmdCheck.PerformClick()
+        Assert.Contains("Alpha エラー", f.txtLog.Text)
+    End Sub
+
 End Class
