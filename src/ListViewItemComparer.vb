@@ -114,9 +114,7 @@ Public Class ListViewItemComparer
                 'Doubleとして比較
                 Dim resx As Double = [Double].Parse(itemx.SubItems(_column).Text)
                 Dim resy As Double = [Double].Parse(itemy.SubItems(_column).Text)
-                ' CInt rounds the difference, so values up to 0.5 apart compare equal. For
-                ' example, 2.3 and 2.0 give 0.
-                result = CInt(resx - resy)
+                result = resx.CompareTo(resy)
         End Select
 
         '並び順によって、上下四逆にする

@@ -5,6 +5,13 @@ Public Class frmMain
     ''' </summary>
     Private ReadOnly ColumnFields() As String = {"presence", "name", "lastLogin", "clanName", "clanAbbr", "skillLevel", "points", "eloPRMax", "elo1v1", "elo1v1Max", "eloTeam", "eloTeamMax", "Note", "Url1", "Url2", "Url3"}
 
+    ''' <summary>
+    ''' How each column is compared when the list is sorted by it, in column order.
+    ''' </summary>
+    Private ReadOnly ColumnModes() As ListViewItemComparer.ComparerMode = {ListViewItemComparer.ComparerMode.String, ListViewItemComparer.ComparerMode.String, ListViewItemComparer.ComparerMode.DateTime, ListViewItemComparer.ComparerMode.String, ListViewItemComparer.ComparerMode.String, ListViewItemComparer.ComparerMode.Integer, ListViewItemComparer.ComparerMode.Integer, ListViewItemComparer.ComparerMode.Integer, ListViewItemComparer.ComparerMode.Integer, ListViewItemComparer.ComparerMode.Integer, ListViewItemComparer.ComparerMode.Integer, ListViewItemComparer.ComparerMode.Integer, ListViewItemComparer.ComparerMode.String, ListViewItemComparer.ComparerMode.String, ListViewItemComparer.ComparerMode.String, ListViewItemComparer.ComparerMode.String}
+
+    Private Sorter As ListViewItemComparer
+
     Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         For i = 0 To ColumnFields.Length - 1
@@ -13,6 +20,10 @@ Public Class frmMain
         txtUserName.AutoCompleteCustomSource.AddRange(New XmlSerializer(GetType(String())).Deserialize(New StringReader(My.Resources.usersuggest)))
         cboGameType.SelectedIndex = MainSettings.GameType
         chkLogView.Checked = MainSettings.LogView
+        chkGridView.Checked = MainSettings.GridView
+        Sorter = New ListViewItemComparer(MainSettings.SortType, SortOrder.Ascending, ListViewItemComparer.ComparerMode.String)
+        Sorter.ColumnModes = ColumnModes
+        lvwMain.ListViewItemSorter = Sorter
 
         ' Without the file the list starts empty.
         If File.Exists(SettingsPath & "users.xml") Then
@@ -22,6 +33,7 @@ Public Class frmMain
                     SetUserEdit(User(0), User(1), User(2), User(3), User(4))
                 Next
             End Using
+            lvwMain.Sort()
         End If
 
     End Sub
@@ -40,6 +52,8 @@ Public Class frmMain
         Next
         MainSettings.GameType = cboGameType.SelectedIndex
         MainSettings.LogView = chkLogView.Checked
+        MainSettings.GridView = chkGridView.Checked
+        MainSettings.SortType = Sorter.Column
         If chkLogView.Checked Then MainSettings.LogSplit = spcMain.SplitterDistance
         SaveSetting(SettingsPath & "settings.xml")
 
@@ -80,7 +94,7 @@ Public Class frmMain
     Private Sub AddUser(ByVal Name As String)
 
         If Name = "" OrElse FindUser(Name) IsNot Nothing Then Return
-        Dim Cells(ColumnFields.Length - 1) As String
+        Dim Cells() As String = Enumerable.Range(0, ColumnFields.Length).Select(Function(i) CellText(i, "")).ToArray
         Cells(chdName.Index) = Name
         lvwMain.Items.Add(New ListViewItem(Cells))
 
@@ -90,6 +104,7 @@ Public Class frmMain
 
         AddUser(txtUserName.Text.Trim)
         txtUserName.Clear()
+        lvwMain.Sort()
 
     End Sub
 
@@ -152,7 +167,7 @@ Public Class frmMain
                     Dim Answer As String = Client.DownloadString(My.Settings.ServerUrl & "?game=" & cboGameType.SelectedIndex & "&name=" & Uri.EscapeDataString(Name))
                     If Answer.Contains("<name>") Then
                         For i = 0 To chdEloTeamMax.Index
-                            Item.SubItems(i).Text = GetTrimString(Answer, "<" & ColumnFields(i) & ">", "</" & ColumnFields(i) & ">")
+                            Item.SubItems(i).Text = CellText(i, GetTrimString(Answer, "<" & ColumnFields(i) & ">", "</" & ColumnFields(i) & ">"))
                         Next
                     Else
                         Result = "ユーザーが見つかりません"
@@ -164,6 +179,40 @@ Public Class frmMain
                 txtLog.AppendText(Now.ToString & " " & Name & " " & Result & vbCrLf)
             Next
         End Using
+        lvwMain.Sort()
+
+    End Sub
+
+    ''' <summary>
+    ''' The value, or where it is empty (not checked yet, or not sent) one that the column's
+    ''' sort mode can read.
+    ''' </summary>
+    Private Function CellText(ByVal Column As Integer, ByVal Value As String) As String
+
+        If Value <> "" Then Return Value
+        Select Case ColumnModes(Column)
+            Case ListViewItemComparer.ComparerMode.Integer
+                Return "0"
+            Case ListViewItemComparer.ComparerMode.DateTime
+                Return DateTime.MinValue.ToString
+        End Select
+        Return ""
+
+    End Function
+
+    ''' <summary>
+    ''' A second click on the same column reverses the order: the Column setter does that.
+    ''' </summary>
+    Private Sub lvwMain_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles lvwMain.ColumnClick
+
+        Sorter.Column = e.Column
+        lvwMain.Sort()
+
+    End Sub
+
+    Private Sub chkGridView_CheckedChanged(sender As Object, e As EventArgs) Handles chkGridView.CheckedChanged
+
+        lvwMain.GridLines = chkGridView.Checked
 
     End Sub
 

@@ -108,4 +108,25 @@ Public Class MainWindowTests
         Assert.Contains("Alpha エラー", f.txtLog.Text)
     End Sub
 
+    <Fact>
+    Sub HeaderClickSortsNumbersAndDatesAndReversesOnSecondClick()
+        Start()
+        AddUsers("A", "B", "C")
+        Dim Rows = f.lvwMain.Items.Cast(Of ListViewItem).ToDictionary(Function(Item) Item.SubItems(f.chdName.Index).Text)
+        Rows("A").SubItems(f.chdSkillLevel.Index).Text = "10"
+        Rows("A").SubItems(f.chdLastLogin.Index).Text = "2026-12-02 10:00:00"
+        Rows("B").SubItems(f.chdSkillLevel.Index).Text = "2"
+        Rows("B").SubItems(f.chdLastLogin.Index).Text = "2026-12-02 9:00:00"
+        Dim ClickHeader = Sub(Column As ColumnHeader) GetType(ListView).GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.lvwMain, {New ColumnClickEventArgs(Column.Index)})
+        Dim Names = Function() String.Join(",", f.lvwMain.Items.Cast(Of ListViewItem).Select(Function(Item) Item.SubItems(f.chdName.Index).Text))
+        ClickHeader(f.chdSkillLevel)
+        Assert.Equal("C,B,A", Names())
+        ClickHeader(f.chdSkillLevel)
+        Assert.Equal("A,B,C", Names())
+        ClickHeader(f.chdLastLogin)
+        Assert.Equal("A,B,C", Names())
+        f.Close()
+        Assert.Equal(2, MainSettings.SortType)
+    End Sub
+
 End Class

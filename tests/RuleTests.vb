@@ -9,4 +9,11 @@ Public Class RuleTests
         Assert.Equal("", GetTrimString("a[]c", "[", "]"))
     End Sub
 
+    <Fact>
+    Sub ComparerOrdersDoublesLessThanHalfApart()
+        Dim Comparer As New ListViewItemComparer(0, SortOrder.Ascending, ListViewItemComparer.ComparerMode.Double)
+        Assert.True(Comparer.Compare(New ListViewItem("2.3"), New ListViewItem("2.0")) > 0)
+        Assert.True(Comparer.Compare(New ListViewItem("2.0"), New ListViewItem("2.3")) < 0)
+    End Sub
+
 End Class
