@@ -88,9 +88,14 @@ Module Main
         Dim fs As New FileStream(Path, System.IO.FileMode.Open)
 
         ' Fields absent from the file keep the values from Settings.New, because XmlSerializer
-        ' builds the object with that constructor.
-        MainSettings = serializer.Deserialize(fs)
-        fs.Close()
+        ' builds the object with that constructor. A malformed or partly written file leaves
+        ' MainSettings as it was.
+        Try
+            MainSettings = serializer.Deserialize(fs)
+        Catch ex As InvalidOperationException
+        Finally
+            fs.Close()
+        End Try
 
     End Sub
 

@@ -25,13 +25,16 @@ Public Class frmMain
         Sorter.ColumnModes = ColumnModes
         lvwMain.ListViewItemSorter = Sorter
 
-        ' Without the file the list starts empty.
+        ' Without the file, or with a malformed or partly written one, the list starts empty.
         If File.Exists(SettingsPath & "users.xml") Then
             Using fs As New FileStream(SettingsPath & "users.xml", FileMode.Open)
-                For Each User As String() In New XmlSerializer(GetType(List(Of String()))).Deserialize(fs)
-                    AddUser(User(0))
-                    SetUserEdit(User(0), User(1), User(2), User(3), User(4))
-                Next
+                Try
+                    For Each User As String() In New XmlSerializer(GetType(List(Of String()))).Deserialize(fs)
+                        AddUser(User(0))
+                        SetUserEdit(User(0), User(1), User(2), User(3), User(4))
+                    Next
+                Catch ex As InvalidOperationException
+                End Try
             End Using
             lvwMain.Sort()
         End If

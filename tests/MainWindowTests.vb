@@ -48,6 +48,11 @@ Public Class MainWindowTests
         MainSettings = New Settings
         LoadSetting(SettingsPath & "settings.xml")
         Assert.Equal({30, 40, 700, 500, 155}, {MainSettings.MainLeft, MainSettings.MainTop, MainSettings.MainWidth, MainSettings.MainHeight, MainSettings.clanName})
+        File.WriteAllText(SettingsPath & "settings.xml", File.ReadAllText(SettingsPath & "settings.xml").Substring(0, 300))
+        MainSettings = New Settings
+        LoadSetting(SettingsPath & "settings.xml")
+        SaveSetting(SettingsPath & "settings.xml")
+        Assert.Equal(50, MainSettings.MainLeft)
     End Sub
 
     <Fact>
@@ -78,6 +83,16 @@ Public Class MainWindowTests
         f.Close()
         Start()
         Assert.Equal({({"Alpha", "", "", "", ""}), ({"Bravo", "n", "u1", "u2", "u3"})}, UserCells())
+        f.Close()
+        File.WriteAllText(SettingsPath & "users.xml", File.ReadAllText(SettingsPath & "users.xml").Substring(0, 200))
+        ' Form.Show hands an exception in Load to Application.ThreadException.
+        Dim Thrown As Exception = Nothing
+        Dim Catcher As Threading.ThreadExceptionEventHandler = Sub(o, e) Thrown = e.Exception
+        AddHandler Application.ThreadException, Catcher
+        Start()
+        RemoveHandler Application.ThreadException, Catcher
+        Assert.Null(Thrown)
+        Assert.Empty(UserCells())
     End Sub
 
     <Fact>
