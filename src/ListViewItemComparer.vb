@@ -92,10 +92,11 @@ Public Class ListViewItemComparer
         Dim itemy As ListViewItem = CType(y, ListViewItem)
 
         '指定された比較方法を決定する
+        Dim columnMode As ComparerMode = _mode
         If _columnModes IsNot Nothing AndAlso _columnModes.Length > _column Then
-            _mode = _columnModes(_column)
+            columnMode = _columnModes(_column)
         End If
-        Select Case _mode
+        Select Case columnMode
             Case ComparerMode.String
                 '文字列として比較
                 result = [String].Compare(itemx.SubItems(_column).Text, _
