@@ -118,7 +118,7 @@ Public Class ListViewItemComparer
                 result = resx.CompareTo(resy)
         End Select
 
-        '並び順によって、上下四逆にする
+        '並び順によって、上下を逆にする
         If _order = SortOrder.Descending Then
             result = -result
         ElseIf _order = SortOrder.None Then
